@@ -216,8 +216,9 @@ Public Class Main
         Try
             'Close all forms except Me
             For Form As Integer = My.Application.OpenForms.Count - 1 To 0 Step -1
-                ' The empty branch skips the main form so only the other forms are closed.
-                If My.Application.OpenForms.Item(Form) Is Me Then
+                ' The empty branch skips the main form and the splash screen, which the application
+                ' hides itself once its minimum display time is over.
+                If My.Application.OpenForms.Item(Form) Is Me OrElse My.Application.OpenForms.Item(Form) Is My.Application.SplashScreen Then
                 Else
                     My.Application.OpenForms.Item(Form).Close()
                 End If
