@@ -6,9 +6,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartShowsSplashFiveSecondsThenMainWindowWithLogin()
         Ui.Run(Sub()
-                   Using New Prompt(DialogResult.Yes)
-                       WelbeTo.My.MyProject.Forms.Main = Nothing
-                   End Using
+                   DropMain()
                    Dim clock = Stopwatch.StartNew()
                    Dim splashVersion As String = Nothing
                    Dim splashGoneAt As Long = -1
@@ -56,9 +54,7 @@ Public Class StartTests
     <Fact>
     Public Sub StatusLogCreatesItsFolderAndWritesDayFileRows()
         Ui.Run(Sub()
-                   Using New Prompt(DialogResult.Yes)
-                       WelbeTo.My.MyProject.Forms.Main = Nothing
-                   End Using
+                   DropMain()
                    If Directory.Exists(LogFolder()) Then Directory.Delete(LogFolder(), True)
                    Dim main = ShownMain()
                    Dim day = Now.ToString("MMddyyyy")

@@ -55,6 +55,13 @@ Friend Module Ui
         Return Path.Combine(Strings.Left(Application.StartupPath, 2), "WelbeTo-Logs")
     End Function
 
+    ''' <summary>Drops the main window's default instance, so that the next use makes a new one.</summary>
+    Public Sub DropMain()
+        Using New Prompt(DialogResult.Yes)
+            WelbeTo.My.MyProject.Forms.Main = Nothing
+        End Using
+    End Sub
+
     ''' <summary>The program's main window, the My.Forms default instance, shown and loaded.</summary>
     Public Function ShownMain() As WelbeTo.Main
         Dim main = WelbeTo.My.MyProject.Forms.Main
