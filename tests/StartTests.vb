@@ -1,4 +1,3 @@
-Imports System.Text.RegularExpressions
 Imports System.Threading
 
 ''' <summary>Jobs 1 to 3 and 5: start with the login page, status log, single instance.</summary>
@@ -12,6 +11,7 @@ Public Class StartTests
                    Dim splashGoneAt As Long = -1
                    Dim main As WelbeTo.Main = Nothing
                    Dim bounds As Rectangle, menus As String() = Nothing, page As Form = Nothing, address As Object = Nothing
+                   Dim trayShown As Boolean, background As Image = Nothing
                    Dim watch As New System.Windows.Forms.Timer With {.Interval = 100}
                    AddHandler watch.Tick,
                        Sub()
@@ -26,9 +26,8 @@ Public Class StartTests
                                menus = main.MenuStrip.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray()
                                page = main.ActiveMdiChild
                                If page IsNot Nothing Then address = Field(page, "xURL")
-                               Assert.True(main.NotifyIcon.Visible)
-                               Assert.NotNull(main.NotifyIcon.Icon)
-                               Assert.NotNull(main.BackgroundImage)
+                               trayShown = main.NotifyIcon.Visible AndAlso main.NotifyIcon.Icon IsNot Nothing
+                               background = main.BackgroundImage
                                main.Dispose()
                            End If
                        End Sub
@@ -45,6 +44,8 @@ Public Class StartTests
                    Assert.InRange(bounds.Left - (screen.Width - bounds.Width) \ 2, -1, 1)
                    Assert.InRange(bounds.Top - (screen.Height - bounds.Height) \ 2, -1, 1)
                    Assert.Equal({"&File", "&Job Application", "Job Search &Resources", "&Help"}, menus)
+                   Assert.True(trayShown)
+                   Assert.NotNull(background)
                    Assert.IsType(Of WelbeTo.Login)(page)
                    Assert.Equal(DockStyle.Fill, page.Dock)
                    Assert.Equal("https://www.careerportal.example/Secure/Application/Login.aspx", address)
