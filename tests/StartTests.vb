@@ -1,6 +1,6 @@
 Imports System.Threading
 
-''' <summary>Jobs 1 to 3 and 5: start with the login page, status log, single instance.</summary>
+''' <summary>Jobs 1 to 5: start with the login page, status log, single instance, offline start.</summary>
 Public Class StartTests
     <Fact>
     Public Sub StartShowsSplashFiveSecondsThenMainWindowWithLogin()
@@ -87,11 +87,25 @@ Public Class StartTests
         End Try
     End Sub
 
-    ''' <summary>Starts the program the way the README does.</summary>
-    Private Shared Function StartCopy() As Process
+    <Fact>
+    Public Sub OfflineStartShowsNoInternetAccess()
+        Dim copy = StartCopy(offline:=True)
+        Try
+            Assert.NotNull(WaitForWindow("^No Internet Access$"))
+        Finally
+            copy.Kill()
+        End Try
+    End Sub
+
+    ''' <summary>Starts the program the way the README does; offline, in a network namespace with only loopback up.</summary>
+    Private Shared Function StartCopy(Optional ByVal offline As Boolean = False) As Process
         Dim folder = AppDomain.CurrentDomain.BaseDirectory
         Dim start As New ProcessStartInfo(Path.Combine(folder, "WelbeTo"), "WelbeTo.exe") With {
             .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
+        If offline Then
+            start.FileName = "unshare"
+            start.Arguments = "-n sh -c 'ip link set lo up && exec ./WelbeTo WelbeTo.exe'"
+        End If
         start.EnvironmentVariables("MONO_IOMAP") = "all"
         Return Process.Start(start)
     End Function
