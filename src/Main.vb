@@ -158,7 +158,7 @@ Public Class Main
             'Check for existing instance of program in process.
             If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
                 'Close the new instance
-                Application.Exit()
+                End
             End If
         Catch ex As Exception
             xFunctionName = "Error: Existing Instance"

@@ -69,15 +69,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub SecondCopyAsksToCloseAndEndsWhileFirstRuns()
+    Public Sub SecondCopyEndsByItselfWhileFirstRuns()
         Dim first = StartCopy(), second As Process = Nothing
         Try
             ' The first copy prints its folder once its own single-instance check is over.
             Assert.True(first.StandardOutput.ReadLineAsync().Wait(30000))
             second = StartCopy()
-            Dim yes = WaitForWindow("^Yes$")
-            Assert.NotNull(yes)
-            Xdotool("mousemove --window " & yes & " 10 10 click 1")
+            ' No close prompt stands in the way: a No there would leave the second copy running.
             Assert.True(second.WaitForExit(20000))
             Assert.False(first.HasExited)
         Finally
