@@ -269,9 +269,10 @@ Public Class Main
                 ' The row layout is date,time,function,message,N.
                 w.WriteLine(xFileDate & "," & xFileTime & "," & xFunctionName & "," & xValue & ",N")
                 w.Close()
-                w.Dispose()
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
+            Finally
+                If w IsNot Nothing Then w.Dispose()
             End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
