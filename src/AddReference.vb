@@ -9,7 +9,7 @@ Public Class AddReference
     Dim isAvailable As Boolean = My.Computer.Network.IsAvailable
 
     Public Declare Ansi Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName _
-                                             As String) As Long
+                                             As String) As Integer
 
     Private Sub Manage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try

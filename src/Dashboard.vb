@@ -54,6 +54,6 @@ Public Class Dashboard
     ''' opens.
     ''' </summary>
     Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" ( _
-      ByVal lpszUrlName As String) As Long
+      ByVal lpszUrlName As String) As Integer
 
 End Class

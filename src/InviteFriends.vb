@@ -50,6 +50,6 @@ Public Class InviteFriends
     ''' loading.
     ''' </summary>
     Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" ( _
-      ByVal lpszUrlName As String) As Long
+      ByVal lpszUrlName As String) As Integer
 
 End Class

@@ -49,6 +49,6 @@ Public Class Login
     ''' This binds the ANSI export. The returned value is not used by Load.
     ''' </summary>
     Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" ( _
-      ByVal lpszUrlName As String) As Long
+      ByVal lpszUrlName As String) As Integer
 
 End Class

@@ -24,7 +24,7 @@ Public Class Main
     ''' alias.
     ''' </summary>
     Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" _
-    Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
+    Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
     ''' <summary>
     ''' These fields are set before InitializeComponent. xMapPath is the folder holding the

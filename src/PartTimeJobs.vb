@@ -2,7 +2,7 @@ Partial Public Class PartTimeJobs
     ''' <summary>
     ''' Make sure the specified URL is not in the cache
     ''' </summary>
-    Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
+    Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
     Private xURL As String
     Private xFunctionName As String
     Private xValue As String

@@ -19,7 +19,7 @@ Public Class RequestReference
     End Sub
 
     Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" _
-Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
+Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
     Private Sub Manage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try

@@ -7,7 +7,7 @@ Public Class ViewVJReport
     ''' Read once when the form is built; Load does not check the network again.
     ''' </summary>
     Private isAvailable As Boolean = My.Computer.Network.IsAvailable
-    Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Long
+    Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
 
     Private Sub Manage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
