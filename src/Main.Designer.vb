@@ -26,17 +26,17 @@ Partial Class Main
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Main))
         Me.NotifyIcon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.FileMenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.StartupOptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LoginToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ManageProfileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ChangePasswordToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.PartTimeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.NewspaperToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OnlineJobsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RegisterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip = New System.Windows.Forms.MenuStrip
@@ -53,9 +53,9 @@ Partial Class Main
         Me.ManageAttachmentsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ManageWelbeToReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem
+        Me.VerificationSetupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ManageJobApplicationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.BuildAndSendJobApplicationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.BuildAndSendJobApplicationToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewJobApplicationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.InviteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuItem1 = New System.Windows.Forms.MenuItem
@@ -76,17 +76,17 @@ Partial Class Main
         '
         'FileMenu
         '
-        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartupOptionsToolStripMenuItem, Me.ManageProfileToolStripMenuItem, Me.ChangePasswordToolStripMenuItem, Me.ToolStripMenuItem1})
+        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoginToolStripMenuItem, Me.ManageProfileToolStripMenuItem, Me.ChangePasswordToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.FileMenu.ImageTransparentColor = System.Drawing.SystemColors.ActiveBorder
         Me.FileMenu.Name = "FileMenu"
         Me.FileMenu.Size = New System.Drawing.Size(37, 20)
         Me.FileMenu.Text = "&File"
         '
-        'StartupOptionsToolStripMenuItem
+        'LoginToolStripMenuItem
         '
-        Me.StartupOptionsToolStripMenuItem.Name = "StartupOptionsToolStripMenuItem"
-        Me.StartupOptionsToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
-        Me.StartupOptionsToolStripMenuItem.Text = "&Login"
+        Me.LoginToolStripMenuItem.Name = "LoginToolStripMenuItem"
+        Me.LoginToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.LoginToolStripMenuItem.Text = "&Login"
         '
         'ManageProfileToolStripMenuItem
         '
@@ -100,12 +100,12 @@ Partial Class Main
         Me.ChangePasswordToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
         Me.ChangePasswordToolStripMenuItem.Text = "&Change Password"
         '
-        'ToolStripMenuItem1
+        'ExitToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
-        Me.ToolStripMenuItem1.Text = "E&xit"
+        Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
+        Me.ExitToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.ExitToolStripMenuItem.Text = "E&xit"
         '
         'ToolsMenu
         '
@@ -134,22 +134,22 @@ Partial Class Main
         '
         'HelpMenu
         '
-        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ToolStripSeparator8, Me.AboutToolStripMenuItem})
+        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem, Me.RegisterToolStripMenuItem, Me.ToolStripSeparator8, Me.AboutToolStripMenuItem})
         Me.HelpMenu.Name = "HelpMenu"
         Me.HelpMenu.Size = New System.Drawing.Size(44, 20)
         Me.HelpMenu.Text = "&Help"
         '
-        'ToolStripMenuItem2
+        'HelpToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(281, 22)
-        Me.ToolStripMenuItem2.Text = "&Help"
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(281, 22)
+        Me.HelpToolStripMenuItem.Text = "&Help"
         '
-        'ToolStripMenuItem3
+        'RegisterToolStripMenuItem
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(281, 22)
-        Me.ToolStripMenuItem3.Text = "&Register"
+        Me.RegisterToolStripMenuItem.Name = "RegisterToolStripMenuItem"
+        Me.RegisterToolStripMenuItem.Size = New System.Drawing.Size(281, 22)
+        Me.RegisterToolStripMenuItem.Text = "&Register"
         '
         'ToolStripSeparator8
         '
@@ -174,7 +174,7 @@ Partial Class Main
         '
         'JobApplicationToolStripMenuItem
         '
-        Me.JobApplicationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DashboardToolStripMenuItem, Me.ResumeManagerToolStripMenuItem, Me.ReferencesManagerToolStripMenuItem, Me.PortfolioManagerToolStripMenuItem, Me.ManageWelbeToReportToolStripMenuItem, Me.BuildAndSendJobApplicationToolStripMenuItem, Me.InviteToolStripMenuItem})
+        Me.JobApplicationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DashboardToolStripMenuItem, Me.ResumeManagerToolStripMenuItem, Me.ReferencesManagerToolStripMenuItem, Me.PortfolioManagerToolStripMenuItem, Me.ManageWelbeToReportToolStripMenuItem, Me.ManageJobApplicationsToolStripMenuItem, Me.InviteToolStripMenuItem})
         Me.JobApplicationToolStripMenuItem.Name = "JobApplicationToolStripMenuItem"
         Me.JobApplicationToolStripMenuItem.Size = New System.Drawing.Size(101, 20)
         Me.JobApplicationToolStripMenuItem.Text = "&Job Application"
@@ -244,7 +244,7 @@ Partial Class Main
         '
         'ManageWelbeToReportToolStripMenuItem
         '
-        Me.ManageWelbeToReportToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewReportToolStripMenuItem, Me.ToolStripMenuItem5})
+        Me.ManageWelbeToReportToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewReportToolStripMenuItem, Me.VerificationSetupToolStripMenuItem})
         Me.ManageWelbeToReportToolStripMenuItem.Name = "ManageWelbeToReportToolStripMenuItem"
         Me.ManageWelbeToReportToolStripMenuItem.Size = New System.Drawing.Size(220, 22)
         Me.ManageWelbeToReportToolStripMenuItem.Text = "Manage &WelbeTo Report"
@@ -255,24 +255,24 @@ Partial Class Main
         Me.ViewReportToolStripMenuItem.Size = New System.Drawing.Size(232, 22)
         Me.ViewReportToolStripMenuItem.Text = "&View WelbeTo Report"
         '
-        'ToolStripMenuItem5
+        'VerificationSetupToolStripMenuItem
         '
-        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(232, 22)
-        Me.ToolStripMenuItem5.Text = "WelbeTo Verification &Setup"
+        Me.VerificationSetupToolStripMenuItem.Name = "VerificationSetupToolStripMenuItem"
+        Me.VerificationSetupToolStripMenuItem.Size = New System.Drawing.Size(232, 22)
+        Me.VerificationSetupToolStripMenuItem.Text = "WelbeTo Verification &Setup"
+        '
+        'ManageJobApplicationsToolStripMenuItem
+        '
+        Me.ManageJobApplicationsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BuildAndSendJobApplicationToolStripMenuItem, Me.ViewJobApplicationsToolStripMenuItem})
+        Me.ManageJobApplicationsToolStripMenuItem.Name = "ManageJobApplicationsToolStripMenuItem"
+        Me.ManageJobApplicationsToolStripMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me.ManageJobApplicationsToolStripMenuItem.Text = "&Manage Job Applications"
         '
         'BuildAndSendJobApplicationToolStripMenuItem
         '
-        Me.BuildAndSendJobApplicationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BuildAndSendJobApplicationToolStripMenuItem1, Me.ViewJobApplicationsToolStripMenuItem})
         Me.BuildAndSendJobApplicationToolStripMenuItem.Name = "BuildAndSendJobApplicationToolStripMenuItem"
-        Me.BuildAndSendJobApplicationToolStripMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me.BuildAndSendJobApplicationToolStripMenuItem.Text = "&Manage Job Applications"
-        '
-        'BuildAndSendJobApplicationToolStripMenuItem1
-        '
-        Me.BuildAndSendJobApplicationToolStripMenuItem1.Name = "BuildAndSendJobApplicationToolStripMenuItem1"
-        Me.BuildAndSendJobApplicationToolStripMenuItem1.Size = New System.Drawing.Size(238, 22)
-        Me.BuildAndSendJobApplicationToolStripMenuItem1.Text = "&Build and Send Job Application"
+        Me.BuildAndSendJobApplicationToolStripMenuItem.Size = New System.Drawing.Size(238, 22)
+        Me.BuildAndSendJobApplicationToolStripMenuItem.Text = "&Build and Send Job Application"
         '
         'ViewJobApplicationsToolStripMenuItem
         '
@@ -328,15 +328,15 @@ Partial Class Main
     End Sub
     Friend WithEvents NotifyIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents FileMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents StartupOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoginToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PartTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewspaperToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OnlineJobsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegisterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
@@ -345,17 +345,17 @@ Partial Class Main
     Friend WithEvents ReferencesManagerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PortfolioManagerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewResumesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BuildAndSendJobApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManageJobApplicationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddResumeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RequestReferenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddReferenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewReferenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ManageAttachmentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BuildAndSendJobApplicationToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuildAndSendJobApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewJobApplicationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ManageWelbeToReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerificationSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InviteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ManageProfileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -280,7 +280,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 
@@ -305,7 +305,7 @@ Public Class Main
         Next
     End Sub
     'Help
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         Try
             Call CloseAll()
             ' Help replaces whatever child was open, like every other menu handler.
@@ -335,7 +335,7 @@ Public Class Main
         Me.Close()
     End Sub
 
-    Private Sub StartupOptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartupOptionsToolStripMenuItem.Click
+    Private Sub LoginToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginToolStripMenuItem.Click
         CloseAll()
         Login.MdiParent = Me
         Login.Dock = DockStyle.Fill
@@ -412,14 +412,14 @@ Public Class Main
         ViewVJReport.Show()
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+    Private Sub VerificationSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerificationSetupToolStripMenuItem.Click
         CloseAll()
         VerificationSetup.MdiParent = Me
         VerificationSetup.Dock = DockStyle.Fill
         VerificationSetup.Show()
     End Sub
 
-    Private Sub BuildAndSendJobApplicationToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildAndSendJobApplicationToolStripMenuItem1.Click
+    Private Sub BuildAndSendJobApplicationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildAndSendJobApplicationToolStripMenuItem.Click
         CloseAll()
         BuildJobApplication.MdiParent = Me
         BuildJobApplication.Dock = DockStyle.Fill
@@ -461,7 +461,7 @@ Public Class Main
         OnlineJobs.Show()
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub RegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterToolStripMenuItem.Click
         ShowRegister()
     End Sub
 End Class

@@ -1,7 +1,7 @@
 ''' <summary>Jobs 5 and 9 to 27: each menu item opens its page form docked in the main window.</summary>
 Public Class PageFormTests
     Public Shared ReadOnly Pages As New TheoryData(Of String, String, String) From {
-        {"StartupOptionsToolStripMenuItem", "Login", "https://www.careerportal.example/Secure/Application/Login.aspx"},
+        {"LoginToolStripMenuItem", "Login", "https://www.careerportal.example/Secure/Application/Login.aspx"},
         {"ManageProfileToolStripMenuItem", "Profile", "https://www.jobportal.example/Secure/Application/Manage-Profile.aspx"},
         {"ChangePasswordToolStripMenuItem", "Password", "https://www.jobportal.example/Secure/Application/Change-Password.aspx"},
         {"DashboardToolStripMenuItem", "Dashboard", "https://www.careerportal.example/Secure/Application/Dashboard.aspx"},
@@ -12,22 +12,22 @@ Public Class PageFormTests
         {"ViewReferenceToolStripMenuItem", "ViewReference", "https://www.portal.example/Secure/Application/Manage-References.aspx"},
         {"ManageAttachmentsToolStripMenuItem", "UploadAttachments", "https://www.welbeto.com/Secure/Application/Manage-Attachments.aspx"},
         {"ViewReportToolStripMenuItem", "ViewVJReport", "https://www.portal.example/Secure/Application/Manage-Report.aspx"},
-        {"ToolStripMenuItem5", "VerificationSetup", "https://www.welbeto.com/Secure/Application/Verification-Setup.aspx"},
-        {"BuildAndSendJobApplicationToolStripMenuItem1", "BuildJobApplication", "https://www.welbeto.example/Secure/Application/Email-Documents.aspx"},
+        {"VerificationSetupToolStripMenuItem", "VerificationSetup", "https://www.welbeto.com/Secure/Application/Verification-Setup.aspx"},
+        {"BuildAndSendJobApplicationToolStripMenuItem", "BuildJobApplication", "https://www.welbeto.example/Secure/Application/Email-Documents.aspx"},
         {"ViewJobApplicationsToolStripMenuItem", "ViewJobApplication", "https://www.welbeto.com/Secure/Application/Manage-Documents.aspx"},
         {"InviteToolStripMenuItem", "InviteFriends", "https://www.careerportal.example/Secure/Application/Invite-Friends.aspx"},
         {"PartTimeToolStripMenuItem", "PartTimeJobs", "http://www.careerportal.example/Application/List-of-Part-Time-Temp-Agencies.aspx"},
         {"NewspaperToolStripMenuItem", "NewspaperJobs", "http://www.careerportal.example/Application/Newspaper-Job-Listings.aspx"},
         {"OnlineJobsToolStripMenuItem", "OnlineJobs", "http://careers.hostedboard.example/"},
-        {"ToolStripMenuItem2", "Help", "http://www.careerportal.example/Application/Support.aspx"},
-        {"ToolStripMenuItem3", "Register", "https://www.jobportal.example/Secure/Application/Register.aspx"}
+        {"HelpToolStripMenuItem", "Help", "http://www.careerportal.example/Application/Support.aspx"},
+        {"RegisterToolStripMenuItem", "Register", "https://www.jobportal.example/Secure/Application/Register.aspx"}
     }
 
     <Theory, MemberData(NameOf(Pages))>
     Public Sub MenuItemOpensItsPageDockedInTheMainWindow(ByVal item As String, ByVal form As String, ByVal address As String)
         Ui.Run(Sub()
                    Dim main = ShownMain()
-                   If main.ActiveMdiChild Is Nothing Then Click(main, "StartupOptionsToolStripMenuItem")
+                   If main.ActiveMdiChild Is Nothing Then Click(main, "LoginToolStripMenuItem")
                    Dim previous = main.ActiveMdiChild
 
                    Click(main, item)

@@ -11,12 +11,12 @@ Public Class ShellTests
     Public Sub ExitClosesChildWindowsThenAsksBeforeClosing(ByVal route As String, ByVal answer As DialogResult)
         Ui.Run(Sub()
                    Dim main = ShownMain()
-                   If main.ActiveMdiChild Is Nothing Then Click(main, "StartupOptionsToolStripMenuItem")
+                   If main.ActiveMdiChild Is Nothing Then Click(main, "LoginToolStripMenuItem")
 
                    Using prompt As New Prompt(answer)
                        Select Case route
                            Case "File > Exit"
-                               Click(main, "ToolStripMenuItem1")
+                               Click(main, "ExitToolStripMenuItem")
                            Case "Ctrl+X"
                                Dim key = Message.Create(main.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero)
                                GetType(Form).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {key, Keys.Control Or Keys.X})
@@ -76,7 +76,7 @@ Public Class ShellTests
     Public Sub AboutOpensBesideCurrentPageAndCloses()
         Ui.Run(Sub()
                    Dim main = ShownMain()
-                   If main.ActiveMdiChild Is Nothing Then Click(main, "StartupOptionsToolStripMenuItem")
+                   If main.ActiveMdiChild Is Nothing Then Click(main, "LoginToolStripMenuItem")
                    Dim page = main.ActiveMdiChild
 
                    Click(main, "AboutToolStripMenuItem")
