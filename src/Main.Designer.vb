@@ -58,10 +58,10 @@ Partial Class Main
         Me.BuildAndSendJobApplicationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewJobApplicationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.InviteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
-        Me.ContextMenu1 = New System.Windows.Forms.ContextMenu
+        Me.MinimizeMenuItem = New System.Windows.Forms.MenuItem
+        Me.RestoreMenuItem = New System.Windows.Forms.MenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.MenuItem
+        Me.TrayContextMenu = New System.Windows.Forms.ContextMenu
         Me.MenuStrip.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -286,24 +286,24 @@ Partial Class Main
         Me.InviteToolStripMenuItem.Size = New System.Drawing.Size(220, 22)
         Me.InviteToolStripMenuItem.Text = "&Invite Friends"
         '
-        'MenuItem1
+        'MinimizeMenuItem
         '
-        Me.MenuItem1.Index = 0
-        Me.MenuItem1.Text = "Minimize"
+        Me.MinimizeMenuItem.Index = 0
+        Me.MinimizeMenuItem.Text = "Minimize"
         '
-        'MenuItem2
+        'RestoreMenuItem
         '
-        Me.MenuItem2.Index = 1
-        Me.MenuItem2.Text = "Restore"
+        Me.RestoreMenuItem.Index = 1
+        Me.RestoreMenuItem.Text = "Restore"
         '
-        'MenuItem3
+        'ExitMenuItem
         '
-        Me.MenuItem3.Index = 2
-        Me.MenuItem3.Text = "Exit"
+        Me.ExitMenuItem.Index = 2
+        Me.ExitMenuItem.Text = "Exit"
         '
-        'ContextMenu1
+        'TrayContextMenu
         '
-        Me.ContextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.MenuItem2, Me.MenuItem3})
+        Me.TrayContextMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MinimizeMenuItem, Me.RestoreMenuItem, Me.ExitMenuItem})
         '
         'Main
         '
@@ -360,9 +360,9 @@ Partial Class Main
     Friend WithEvents ManageProfileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DashboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
-    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+    Friend WithEvents MinimizeMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents RestoreMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents TrayContextMenu As System.Windows.Forms.ContextMenu
 
 End Class

@@ -79,7 +79,7 @@ Public Class Main
 
         ' The tray menu is only reachable through the NotifyIcon. Its Minimize item hides the
         ' whole window rather than minimising it.
-        NotifyIcon.ContextMenu = ContextMenu1
+        NotifyIcon.ContextMenu = TrayContextMenu
 
         'Set drive for folders
         Console.WriteLine(xMapPath)
@@ -146,9 +146,9 @@ Public Class Main
     End Sub
 
     Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' ContextMenu1 is created outside the components container, so the designer Dispose does
+        ' TrayContextMenu is created outside the components container, so the designer Dispose does
         ' not release it.
-        Me.ContextMenu1.Dispose()
+        Me.TrayContextMenu.Dispose()
     End Sub
 
     Public Sub CheckForExistingInstance()
@@ -323,15 +323,15 @@ Public Class Main
     End Sub
 
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub MinimizeMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimizeMenuItem.Click
         Me.Hide()
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub RestoreMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreMenuItem.Click
         Me.Show()
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+    Private Sub ExitMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
         Me.Close()
     End Sub
 

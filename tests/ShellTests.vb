@@ -21,7 +21,7 @@ Public Class ShellTests
                                Dim key = Message.Create(main.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero)
                                GetType(Form).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {key, Keys.Control Or Keys.X})
                            Case "Tray > Exit"
-                               main.MenuItem3.PerformClick()
+                               main.ExitMenuItem.PerformClick()
                        End Select
                        Pump(200)
                        Assert.Equal("Close Resume Builder and Job Search Manager?", prompt.Text)
@@ -37,13 +37,13 @@ Public Class ShellTests
     Public Sub TrayMinimizeHidesAndRestoreShowsMainWindow()
         Ui.Run(Sub()
                    Dim main = ShownMain()
-                   Assert.Same(main.ContextMenu1, main.NotifyIcon.ContextMenu)
+                   Assert.Same(main.TrayContextMenu, main.NotifyIcon.ContextMenu)
 
-                   main.MenuItem1.PerformClick()
+                   main.MinimizeMenuItem.PerformClick()
                    Pump(200)
                    Assert.False(main.Visible)
 
-                   main.MenuItem2.PerformClick()
+                   main.RestoreMenuItem.PerformClick()
                    Pump(200)
                    Assert.True(main.Visible)
                End Sub)
