@@ -89,7 +89,7 @@ Public Class ShellTests
                    Assert.Equal("Version 1.8", about.Label1.Text)
                    Assert.Same(page, main.ActiveMdiChild)
 
-                   about.Button1.PerformClick()
+                   about.CloseButton.PerformClick()
                    Pump(200)
                    Assert.True(about.IsDisposed)
                    Assert.False(page.IsDisposed)
