@@ -11,7 +11,7 @@ Public Class AddReference
     Public Declare Ansi Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName _
                                              As String) As Integer
 
-    Private Sub Manage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub AddReference_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' Nothing here closes the form, so when offline it still opens with an empty browser.
             If isAvailable = False Then

@@ -8,7 +8,7 @@ Public Class Dashboard
     ''' keeps its first answer.
     ''' </summary>
     Dim isAvailable As Boolean = My.Computer.Network.IsAvailable
-    Private Sub Manage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Dashboard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' When offline, only the warning is shown and the form still opens with an empty
             ' browser.

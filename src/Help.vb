@@ -6,7 +6,7 @@ Public Class Help
     ''' instance.
     ''' </summary>
     Dim isAvailable As Boolean = My.Computer.Network.IsAvailable
-    Private Sub Manage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Help_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If isAvailable = False Then
                 ' After the warning the form stays open, and no page is loaded.

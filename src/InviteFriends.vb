@@ -5,7 +5,7 @@ Public Class InviteFriends
     ''' Evaluated when the form object is created, so a later Load does not check the network again.
     ''' </summary>
     Dim isAvailable As Boolean = My.Computer.Network.IsAvailable
-    Private Sub Manage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InviteFriends_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If isAvailable = False Then
                 ' With no network the form still shows, but its browser stays empty.

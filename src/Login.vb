@@ -6,7 +6,7 @@ Public Class Login
     ''' was created.
     ''' </summary>
     Dim isAvailable As Boolean = My.Computer.Network.IsAvailable
-    Private Sub Manage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Login_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If isAvailable = False Then
                 ' After this message the form still opens, with nothing loaded.

@@ -10,10 +10,7 @@ Partial Public Class PartTimeJobs
     ''' Read once when the form is built, so later connection changes go unnoticed.
     ''' </summary>
     Private isAvailable As Boolean = My.Computer.Network.IsAvailable
-    ''' <summary>
-    ''' Despite its name, this handles this form's own Load event.
-    ''' </summary>
-    Private Sub Manage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PartTimeJobs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             ' Without a network only a message appears; the form stays open blank.

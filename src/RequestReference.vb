@@ -21,7 +21,7 @@ Public Class RequestReference
     Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" _
 Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
-    Private Sub Manage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RequestReference_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If Not isAvailable Then
                 MessageBox.Show("Internet access required to use this software." & vbNewLine & "Please connect to the internet and try again", "No Internet Access", MessageBoxButtons.OK, MessageBoxIcon.Error)

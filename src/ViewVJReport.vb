@@ -10,7 +10,7 @@ Public Class ViewVJReport
     Public Declare Function DeleteUrlCacheEntry Lib "wininet.dll" Alias "DeleteUrlCacheEntryA" (ByVal lpszUrlName As String) As Integer
 
 
-    Private Sub Manage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ViewVJReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' Without a connection the form still opens, but the browser stays empty.
             If Not isAvailable Then
