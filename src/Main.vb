@@ -215,12 +215,12 @@ Public Class Main
         ' An exception here is logged and stops the loop, leaving later forms open.
         Try
             'Close all forms except Me
-            For Form As Integer = My.Application.OpenForms.Count - 1 To 0 Step -1
+            For index As Integer = My.Application.OpenForms.Count - 1 To 0 Step -1
                 ' The empty branch skips the main form and the splash screen, which the application
                 ' hides itself once its minimum display time is over.
-                If My.Application.OpenForms.Item(Form) Is Me OrElse My.Application.OpenForms.Item(Form) Is My.Application.SplashScreen Then
+                If My.Application.OpenForms.Item(index) Is Me OrElse My.Application.OpenForms.Item(index) Is My.Application.SplashScreen Then
                 Else
-                    My.Application.OpenForms.Item(Form).Close()
+                    My.Application.OpenForms.Item(index).Close()
                 End If
             Next
         Catch ex As Exception
@@ -239,7 +239,7 @@ Public Class Main
         Dim xDate As String
         Dim xNumM, xNumD, xNumY, xNumH, xNumMin, xNumS As String
         Dim xFileDate, xFileTime As String
-        Dim xLogDirectory As String
+        Dim xLogFile As String
         Try
             xNumM = Now.Month
             ' Each part is padded to two digits. For example, 9:05:07 gives the time field
@@ -258,11 +258,11 @@ Public Class Main
             xFileTime = xNumH & xNumMin & xNumS
             ' There is one file per day, named month, day and four-digit year. Rows from the same
             ' day are appended to that file.
-            xLogDirectory = xDriveForFolders & "\WelbeTo-Logs\" & xFileDate & ".txt"
+            xLogFile = xDriveForFolders & "\WelbeTo-Logs\" & xFileDate & ".txt"
             Dim w As StreamWriter
             Try
                 ' Append mode creates the file on the first write of the day.
-                w = New StreamWriter(xLogDirectory, True)
+                w = New StreamWriter(xLogFile, True)
                 ' Fields are comma separated, so commas inside the message become " -" to keep
                 ' every row at five fields.
                 xValue = Replace(xValue, ",", " -")
