@@ -259,7 +259,7 @@ Public Class Main
             ' There is one file per day, named month, day and four-digit year. Rows from the same
             ' day are appended to that file.
             xLogFile = xDriveForFolders & "\WelbeTo-Logs\" & xFileDate & ".txt"
-            Dim w As StreamWriter
+            Dim w As StreamWriter = Nothing
             Try
                 ' Append mode creates the file on the first write of the day.
                 w = New StreamWriter(xLogFile, True)
