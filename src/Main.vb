@@ -236,7 +236,6 @@ Public Class Main
     ''' written.
     ''' </summary>
     Public Sub UpdateStatusLog(ByVal xFunctionName As String, ByVal xValue As String)
-        Dim xDate As String
         Dim xNumM, xNumD, xNumY, xNumH, xNumMin, xNumS As String
         Dim xFileDate, xFileTime As String
         Dim xLogFile As String
